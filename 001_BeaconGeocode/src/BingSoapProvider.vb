@@ -81,7 +81,7 @@ Friend Class BingSoapProvider
                     .FormattedAddress = res.Address.FormattedAddress}, _
                     .LatLong = New LatLong() With {.Latitude = res.Locations(0).Latitude, _
                      .Longitude = res.Locations(0).Longitude}}, _
-                    .Score = If((res.Confidence = Confidence.High), 1, (If((res.Confidence = Confidence.Medium), 0.5, (If((res.Confidence = Confidence.Low), 0.1, 0)))))}))
+                    .Score = If((res.Confidence = BingSoapGeocoder.Confidence.High), 1, (If((res.Confidence = BingSoapGeocoder.Confidence.Medium), 0.5, (If((res.Confidence = BingSoapGeocoder.Confidence.Low), 0.1, 0)))))}))
             find.Results = list.ToArray()
         End If
         Return find
@@ -95,7 +95,7 @@ Friend Class BingSoapProvider
         Dim rte As Route
         Dim req As RouteRequest
         Dim bingOptions As BingSoapRouting.RouteOptions
-        Dim profile As UserProfile
+        Dim profile As BingSoapRouting.UserProfile
         Dim wayPoints As System.Collections.Generic.List(Of BingSoapRouting.Waypoint)
         Dim client As RouteServiceClient
         Dim response As RouteResponse
@@ -118,7 +118,7 @@ Friend Class BingSoapProvider
         End Select
         req.Options = bingOptions
 
-        profile = New UserProfile()
+        profile = New BingSoapRouting.UserProfile()
         ' Any other DistanceUnit value leaves the profile unit at the service default. The
         ' returned distances are in this unit.
         Select Case routeOptions.DistanceUnit

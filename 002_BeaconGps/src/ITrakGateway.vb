@@ -195,7 +195,7 @@ Public Class ITrakGateway : Inherits BaseGateway
                     Dim locationTime As Date
                     ' Time is padded to six digits so "93015" reads as 09:30:15. If parsing fails,
                     ' LocationTime is left unset.
-                    If Date.TryParseExact(match.Groups("date").Value & " " & match.Groups("time").Value.PadLeft(6, "0"c), "MMddyyyy HHmmss", Nothing, Globalization.DateTimeStyles.None, locationTime) Then
+                    If Date.TryParseExact(match.Groups("date").Value & " " & match.Groups("time").Value.PadLeft(6, "0"c), "MMddyyyy HHmmss", Nothing, System.Globalization.DateTimeStyles.None, locationTime) Then
                         .LocationTime = locationTime
                     End If
                 End With

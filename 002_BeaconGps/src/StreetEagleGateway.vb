@@ -273,7 +273,7 @@ Public Class StreetEagleGateway : Inherits BaseGateway
                     ' same numbers. Unknown values pass through unchecked.
                     .JobStatus = CType(message.JobStatus, GpsMessage.GpsJobStatus)
                     .StatusMessage = message.StatusMessage
-                    .ETA = .ETA
+                    .ETA = message.ETA
                 End With
                 Messages.Add(messageObject)
             Next
