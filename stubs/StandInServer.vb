@@ -1,0 +1,74 @@
+Imports System.IO
+Imports System.Net
+Imports System.Text
+
+''' <summary>
+''' The one HTTP listener of the stand-ins: it hands each request to the stand-in that answers
+''' under its path, and writes back what that stand-in replies.
+''' </summary>
+Public Class StandInServer
+
+    Private ReadOnly listener As New HttpListener()
+
+    Public Sub New(ByVal port As Integer)
+        listener.Prefixes.Add(String.Format("http://127.0.0.1:{0}/", port))
+        listener.Start()
+        Dim loopThread As New Threading.Thread(AddressOf Listen) With {.IsBackground = True}
+        loopThread.Start()
+    End Sub
+
+    Private Sub Listen()
+        While listener.IsListening
+            Dim context As HttpListenerContext = listener.GetContext()
+            Threading.ThreadPool.QueueUserWorkItem(Sub() Answer(context))
+        End While
+    End Sub
+
+    Private Sub Answer(ByVal context As HttpListenerContext)
+        Dim request As HttpListenerRequest = context.Request
+        Dim body As String
+        Using reader As New StreamReader(request.InputStream, Encoding.UTF8)
+            body = reader.ReadToEnd()
+        End Using
+        Dim path As String = request.Url.AbsolutePath.ToLowerInvariant()
+        Dim reply As Reply
+        Try
+            Select Case True
+                Case path = "/rest/v1/locations"
+                    reply = BingRestStandIn.Locations(request)
+                Case path.StartsWith("/rest/v1/routes/")
+                    reply = BingRestStandIn.Routes(request)
+                Case Else
+                    reply = New Reply(404, "text/plain", "No stand-in answers at " & path)
+            End Select
+        Catch ex As Exception
+            reply = New Reply(500, "text/plain", ex.ToString())
+        End Try
+        Dim bytes As Byte() = Encoding.UTF8.GetBytes(reply.Body)
+        context.Response.StatusCode = reply.Status
+        context.Response.ContentType = reply.ContentType & "; charset=utf-8"
+        context.Response.ContentLength64 = bytes.Length
+        context.Response.OutputStream.Write(bytes, 0, bytes.Length)
+        context.Response.Close()
+    End Sub
+
+End Class
+
+''' <summary>
+''' What a stand-in answers: an HTTP status, a content type and the text of the body.
+''' </summary>
+Public Class Reply
+    Public ReadOnly Status As Integer
+    Public ReadOnly ContentType As String
+    Public ReadOnly Body As String
+
+    Public Sub New(ByVal status As Integer, ByVal contentType As String, ByVal body As String)
+        Me.Status = status
+        Me.ContentType = contentType
+        Me.Body = body
+    End Sub
+
+    Public Shared Function Xml(ByVal status As Integer, ByVal document As XElement) As Reply
+        Return New Reply(status, "text/xml", "<?xml version=""1.0"" encoding=""utf-8""?>" & document.ToString(SaveOptions.DisableFormatting))
+    End Function
+End Class
