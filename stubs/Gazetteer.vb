@@ -26,9 +26,16 @@ Public Module Gazetteer
         Dim parts As String() = text.Split(","c)
         Dim latitude, longitude As Double
         If parts.Length = 2 AndAlso Double.TryParse(parts(0), NumberStyles.Float, CultureInfo.InvariantCulture, latitude) AndAlso Double.TryParse(parts(1), NumberStyles.Float, CultureInfo.InvariantCulture, longitude) Then
-            Return New Place({text.Trim(), "", "", "", "", "", "", parts(0), parts(1)})
+            Return At(text.Trim(), latitude, longitude)
         End If
         Return Find(text).Select(Function(m) m.Place).FirstOrDefault()
+    End Function
+
+    ''' <summary>
+    ''' A bare position, named as the caller gave it.
+    ''' </summary>
+    Public Function At(ByVal name As String, ByVal latitude As Double, ByVal longitude As Double) As Place
+        Return New Place({name, "", "", "", "", "", "", latitude.ToString("R", CultureInfo.InvariantCulture), longitude.ToString("R", CultureInfo.InvariantCulture)})
     End Function
 
     Friend Function Words(ByVal text As String) As IEnumerable(Of String)

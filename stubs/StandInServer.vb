@@ -38,6 +38,10 @@ Public Class StandInServer
                     reply = BingRestStandIn.Locations(request)
                 Case path.StartsWith("/rest/v1/routes/")
                     reply = BingRestStandIn.Routes(request)
+                Case path = "/bing/geocode"
+                    reply = BingSoapStandIn.Geocode(XElement.Parse(body))
+                Case path = "/bing/route"
+                    reply = BingSoapStandIn.CalculateRoute(XElement.Parse(body))
                 Case Else
                     reply = New Reply(404, "text/plain", "No stand-in answers at " & path)
             End Select
@@ -71,4 +75,21 @@ Public Class Reply
     Public Shared Function Xml(ByVal status As Integer, ByVal document As XElement) As Reply
         Return New Reply(status, "text/xml", "<?xml version=""1.0"" encoding=""utf-8""?>" & document.ToString(SaveOptions.DisableFormatting))
     End Function
+
+    ''' <summary>
+    ''' A SOAP 1.1 envelope around the given body content.
+    ''' </summary>
+    Public Shared Function Soap(ByVal content As XElement) As Reply
+        Return Xml(200, New XElement(Envelope + "Envelope", New XAttribute(XNamespace.Xmlns + "s", Envelope), New XElement(Envelope + "Body", content)))
+    End Function
+
+    ''' <summary>
+    ''' A SOAP 1.1 fault, which the clients raise as an exception.
+    ''' </summary>
+    Public Shared Function SoapFault(ByVal reason As String) As Reply
+        Dim fault As New XElement(Envelope + "Fault", New XElement("faultcode", "s:Client"), New XElement("faultstring", reason))
+        Return Xml(500, New XElement(Envelope + "Envelope", New XAttribute(XNamespace.Xmlns + "s", Envelope), New XElement(Envelope + "Body", fault)))
+    End Function
+
+    Public Shared ReadOnly Envelope As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
 End Class
