@@ -38,6 +38,14 @@ Public Module Gazetteer
         Return New Place({name, "", "", "", "", "", "", latitude.ToString("R", CultureInfo.InvariantCulture), longitude.ToString("R", CultureInfo.InvariantCulture)})
     End Function
 
+    ''' <summary>
+    ''' The gazetteer's place at that position (within about 100 m), else a bare position.
+    ''' </summary>
+    Public Function PlaceAt(ByVal latitude As Double, ByVal longitude As Double) As Place
+        Dim point As Place = At(String.Format(CultureInfo.InvariantCulture, "{0},{1}", latitude, longitude), latitude, longitude)
+        Return If(Places.FirstOrDefault(Function(p) Routing.GreatCircleKm(p, point) < 0.1), point)
+    End Function
+
     Friend Function Words(ByVal text As String) As IEnumerable(Of String)
         Return Regex.Split(If(text, "").ToLowerInvariant(), "[^\p{L}\p{N}]+").Where(Function(w) w.Length > 0)
     End Function

@@ -22,10 +22,26 @@ Public Module Routing
     ''' The initial compass heading from a to b, as one of eight words.
     ''' </summary>
     Public Function Compass(ByVal a As Place, ByVal b As Place) As String
-        Dim lat1 = Radians(a.Latitude), lat2 = Radians(b.Latitude), dLon = Radians(b.Longitude - a.Longitude)
-        Dim bearing = Math.Atan2(Math.Sin(dLon) * Math.Cos(lat2), Math.Cos(lat1) * Math.Sin(lat2) - Math.Sin(lat1) * Math.Cos(lat2) * Math.Cos(dLon)) * 180 / Math.PI
         Dim names = {"north", "northeast", "east", "southeast", "south", "southwest", "west", "northwest"}
-        Return names(CInt(Math.Round(((bearing + 360) Mod 360) / 45)) Mod 8)
+        Return names(CInt(Math.Round(Bearing(a, b) / 45)) Mod 8)
+    End Function
+
+    ''' <summary>
+    ''' The initial heading from a to b in degrees, 0 north to 360.
+    ''' </summary>
+    Public Function Bearing(ByVal a As Place, ByVal b As Place) As Double
+        Dim lat1 = Radians(a.Latitude), lat2 = Radians(b.Latitude), dLon = Radians(b.Longitude - a.Longitude)
+        Dim degrees = Math.Atan2(Math.Sin(dLon) * Math.Cos(lat2), Math.Cos(lat1) * Math.Sin(lat2) - Math.Sin(lat1) * Math.Cos(lat2) * Math.Cos(dLon)) * 180 / Math.PI
+        Return (degrees + 360) Mod 360
+    End Function
+
+    ''' <summary>
+    ''' Straight when the next leg keeps within 30 degrees of the heading of the one before, else
+    ''' the side it turns to.
+    ''' </summary>
+    Public Function Turn(ByVal before As Leg, ByVal after As Leg) As String
+        Dim change = (Bearing(after.Start, after.Finish) - Bearing(before.Start, before.Finish) + 540) Mod 360 - 180
+        Return If(Math.Abs(change) < 30, "Straight", If(change > 0, "Right", "Left"))
     End Function
 
     Private Function Radians(ByVal degrees As Double) As Double

@@ -42,6 +42,10 @@ Public Class StandInServer
                     reply = BingSoapStandIn.Geocode(XElement.Parse(body))
                 Case path = "/bing/route"
                     reply = BingSoapStandIn.CalculateRoute(XElement.Parse(body))
+                Case path = "/map24/geocoder"
+                    reply = NavTeqStandIn.SearchFree(XElement.Parse(body))
+                Case path = "/map24/routing"
+                    reply = NavTeqStandIn.CalculateRoute(XElement.Parse(body))
                 Case Else
                     reply = New Reply(404, "text/plain", "No stand-in answers at " & path)
             End Select

@@ -14,22 +14,33 @@ Public Class StandIns
     Public Sub New()
         SyncLock GetType(StandIns)
             If server Is Nothing Then
-                UseThisAppConfigForSettings()
+                ReadAppConfigUnderMono()
                 server = New Stubs.StandInServer(Port)
             End If
         End SyncLock
     End Sub
 
     ''' <summary>
-    ''' Mono reads application settings from the entry assembly's .config, and a test run has no
-    ''' entry assembly; its settings provider takes the file of a web configuration map instead
-    ''' when one is given, so this test assembly's App.config is handed over that way.
+    ''' Two things of Mono keep a test run from its App.config. The first web service proxy starts
+    ''' System.Web, which puts its own configuration system under ConfigurationManager, so the WCF
+    ''' clients would no longer find their endpoints: System.Web is started here and the client
+    ''' configuration system put back. And application settings are read from the entry assembly's
+    ''' .config, which a test run lacks, or from the file of a web configuration map when one is
+    ''' set: this App.config is set that way, and both libraries' settings are read at once.
     ''' </summary>
-    Private Shared Sub UseThisAppConfigForSettings()
-        Dim provider As Type = GetType(LocalFileSettingsProvider).Assembly.GetType("System.Configuration.CustomizableFileSettingsProvider")
-        If provider IsNot Nothing Then
-            provider.GetField("webConfigurationFileMapType", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, GetType(TestConfigurationMap))
-        End If
+    Private Shared Sub ReadAppConfigUnderMono()
+        Dim settingsProvider As Type = GetType(LocalFileSettingsProvider).Assembly.GetType("System.Configuration.CustomizableFileSettingsProvider")
+        If settingsProvider Is Nothing Then Return
+        Dim configSystem As FieldInfo = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim clientConfigSystem As Object = configSystem.GetValue(Nothing)
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(Type.GetType("System.Web.HttpRuntime, System.Web, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a").TypeHandle)
+        configSystem.SetValue(Nothing, clientConfigSystem)
+
+        settingsProvider.GetField("webConfigurationFileMapType", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, GetType(TestConfigurationMap))
+        For Each library As Assembly In {GetType(BeaconGeocode.Geocoder).Assembly, GetType(BeaconGps.GpsGateway).Assembly}
+            Dim settings = CType(library.GetType(library.GetName().Name & ".My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+            Dim anySetting = settings(settings.Properties.Cast(Of SettingsProperty)().First().Name)
+        Next
     End Sub
 
     Private Class TestConfigurationMap
