@@ -14,8 +14,8 @@ Imports <xmlns:c="http://dev.virtualearth.net/webservices/v1/common">
 Public Module BingSoapStandIn
 
     Public Function Geocode(ByVal envelope As XElement) As Reply
-        If Not IsMapKey(Value(envelope, "ApplicationId")) Then Return Reply.SoapFault("Invalid credentials")
-        Dim matches As List(Of GazetteerMatch) = Gazetteer.Find(Value(envelope, "Query"))
+        If Not IsMapKey(SoapRequest.Value(envelope, "ApplicationId")) Then Return Reply.SoapFault("Invalid credentials")
+        Dim matches As List(Of GazetteerMatch) = Gazetteer.Find(SoapRequest.Value(envelope, "Query"))
         Return Reply.Soap(<gc:GeocodeResponse>
                               <gc:GeocodeResult>
                                   <%= Summary() %>
@@ -52,7 +52,7 @@ Public Module BingSoapStandIn
     ''' UserProfile's DistanceUnit.
     ''' </summary>
     Public Function CalculateRoute(ByVal envelope As XElement) As Reply
-        If Not IsMapKey(Value(envelope, "ApplicationId")) Then Return Reply.SoapFault("Invalid credentials")
+        If Not IsMapKey(SoapRequest.Value(envelope, "ApplicationId")) Then Return Reply.SoapFault("Invalid credentials")
         Dim waypoints As New List(Of Place)
         For Each waypoint As XElement In envelope...<r:Waypoint>
             Dim location As XElement = waypoint.<r:Location>.FirstOrDefault()
@@ -60,7 +60,7 @@ Public Module BingSoapStandIn
             waypoints.Add(Gazetteer.At(If(waypoint.<r:Description>.Value, "waypoint " & (waypoints.Count + 1)), CDbl(location.<c:Latitude>.Value), CDbl(location.<c:Longitude>.Value)))
         Next
         If waypoints.Count < 2 Then Return Reply.SoapFault("A route needs two waypoints")
-        Dim miles As Boolean = Value(envelope, "DistanceUnit") = "Mile"
+        Dim miles As Boolean = SoapRequest.Value(envelope, "DistanceUnit") = "Mile"
         Dim legs As List(Of Leg) = Routing.Legs(waypoints)
         Return Reply.Soap(<rc:CalculateRouteResponse>
                               <rc:CalculateRouteResult>
@@ -106,13 +106,6 @@ Public Module BingSoapStandIn
                    <c:AuthenticationResultCode>ValidCredentials</c:AuthenticationResultCode>
                    <c:StatusCode>Success</c:StatusCode>
                </c:ResponseSummary>
-    End Function
-
-    ''' <summary>
-    ''' The text of the first element of that local name in the request, or Nothing.
-    ''' </summary>
-    Private Function Value(ByVal envelope As XElement, ByVal localName As String) As String
-        Return envelope.Descendants().Where(Function(e) e.Name.LocalName = localName).Select(Function(e) e.Value).FirstOrDefault()
     End Function
 
 End Module

@@ -14,9 +14,9 @@ Public Module NavTeqStandIn
 
     Public Function SearchFree(ByVal envelope As XElement) As Reply
         Inline(envelope)
-        If Not IsMapKey(Value(envelope, "Map24ID")) Then Return Reply.SoapFault("Invalid Map24ID")
-        Dim most As Integer = CInt(If(Value(envelope, "MaxNoOfAlternatives"), "10"))
-        Dim matches = Gazetteer.Find(Value(envelope, "SearchText")).Take(most).ToList()
+        If Not IsMapKey(SoapRequest.Value(envelope, "Map24ID")) Then Return Reply.SoapFault("Invalid Map24ID")
+        Dim most As Integer = CInt(If(SoapRequest.Value(envelope, "MaxNoOfAlternatives"), "10"))
+        Dim matches = Gazetteer.Find(SoapRequest.Value(envelope, "SearchText")).Take(most).ToList()
         Return Encoded(<geo:searchFreeResponse>
                            <MapSearchResponse xsi:type="geo:MapSearchResponse">
                                <Alternatives xsi:type="soapenc:Array" soapenc:arrayType=<%= "geo:MapSearchAlternative[" & matches.Count & "]" %>>
@@ -39,7 +39,7 @@ Public Module NavTeqStandIn
     ''' </summary>
     Public Function CalculateRoute(ByVal envelope As XElement) As Reply
         Inline(envelope)
-        If Not IsMapKey(Value(envelope, "Map24ID")) Then Return Reply.SoapFault("Invalid Map24ID")
+        If Not IsMapKey(SoapRequest.Value(envelope, "Map24ID")) Then Return Reply.SoapFault("Invalid Map24ID")
         Dim request As XElement = envelope.Descendants().First(Function(e) e.Name.LocalName = "CalculateRouteRequest")
         Dim points As New List(Of XElement) From {request.<Start>.<Coordinate>.FirstOrDefault()}
         points.AddRange(request.<ViaPoints>.<Item>.<Coordinate>)
@@ -116,9 +116,5 @@ Public Module NavTeqStandIn
             open = envelope.Descendants().Where(Function(e) e.Attribute("href") IsNot Nothing AndAlso Not e.HasElements AndAlso byId(e.Attribute("href").Value).HasElements).ToList()
         End While
     End Sub
-
-    Private Function Value(ByVal envelope As XElement, ByVal localName As String) As String
-        Return envelope.Descendants().Where(Function(e) e.Name.LocalName = localName).Select(Function(e) e.Value).FirstOrDefault()
-    End Function
 
 End Module

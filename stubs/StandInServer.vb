@@ -46,6 +46,14 @@ Public Class StandInServer
                     reply = NavTeqStandIn.SearchFree(XElement.Parse(body))
                 Case path = "/map24/routing"
                     reply = NavTeqStandIn.CalculateRoute(XElement.Parse(body))
+                Case path = "/itrak"
+                    reply = ITrakStandIn.Answer(request)
+                Case path = "/insight/vehicledata.asmx"
+                    reply = StreetEagleStandIn.Answer(XElement.Parse(body))
+                Case path = "/c3"
+                    reply = C3StandIn.Answer(XElement.Parse(body))
+                Case path = "/teletrac"
+                    reply = TeletracStandIn.Answer(XElement.Parse(body))
                 Case Else
                     reply = New Reply(404, "text/plain", "No stand-in answers at " & path)
             End Select
@@ -97,3 +105,17 @@ Public Class Reply
 
     Public Shared ReadOnly Envelope As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
 End Class
+
+''' <summary>
+''' Reading a SOAP request: the operation is the element inside Body; a value is the text of the
+''' first element of that local name, whatever its namespace.
+''' </summary>
+Public Module SoapRequest
+    Public Function Operation(ByVal envelope As XElement) As XElement
+        Return envelope.Element(Reply.Envelope + "Body").Elements().First()
+    End Function
+
+    Public Function Value(ByVal request As XElement, ByVal localName As String) As String
+        Return request.Descendants().Where(Function(e) e.Name.LocalName = localName).Select(Function(e) e.Value).FirstOrDefault()
+    End Function
+End Module
