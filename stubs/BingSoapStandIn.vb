@@ -57,7 +57,7 @@ Public Module BingSoapStandIn
         For Each waypoint As XElement In envelope...<r:Waypoint>
             Dim location As XElement = waypoint.<r:Location>.FirstOrDefault()
             If location Is Nothing OrElse location.<c:Latitude>.FirstOrDefault() Is Nothing Then Return Reply.SoapFault("Waypoint " & (waypoints.Count + 1) & " has no location")
-            waypoints.Add(Gazetteer.At(If(waypoint.<r:Description>.Value, "waypoint " & (waypoints.Count + 1)), CDbl(location.<c:Latitude>.Value), CDbl(location.<c:Longitude>.Value)))
+            waypoints.Add(Gazetteer.PlaceAt(CDbl(location.<c:Latitude>.Value), CDbl(location.<c:Longitude>.Value)))
         Next
         If waypoints.Count < 2 Then Return Reply.SoapFault("A route needs two waypoints")
         Dim miles As Boolean = SoapRequest.Value(envelope, "DistanceUnit") = "Mile"

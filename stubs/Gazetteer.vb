@@ -19,14 +19,14 @@ Public Module Gazetteer
     End Function
 
     ''' <summary>
-    ''' A waypoint given as "lat,long" stands for itself; any other text is the best match of the
-    ''' gazetteer, or Nothing when nothing matches.
+    ''' A waypoint given as "lat,long" is the place at that position; any other text is the best
+    ''' match of the gazetteer, or Nothing when nothing matches.
     ''' </summary>
     Public Function Resolve(ByVal text As String) As Place
         Dim parts As String() = text.Split(","c)
         Dim latitude, longitude As Double
         If parts.Length = 2 AndAlso Double.TryParse(parts(0), NumberStyles.Float, CultureInfo.InvariantCulture, latitude) AndAlso Double.TryParse(parts(1), NumberStyles.Float, CultureInfo.InvariantCulture, longitude) Then
-            Return At(text.Trim(), latitude, longitude)
+            Return PlaceAt(latitude, longitude)
         End If
         Return Find(text).Select(Function(m) m.Place).FirstOrDefault()
     End Function
