@@ -6,7 +6,7 @@ Imports BeaconGps
 Public MustInherit Class GpsProviderTests
     Implements IClassFixture(Of StandIns)
 
-    Protected Shared Function Gateway(ByVal gatewayId As Integer, ByVal accountId As String, ByVal userName As String, ByVal password As String) As GpsGateway
+    Protected Shared Function NewGateway(ByVal gatewayId As Integer, ByVal accountId As String, ByVal userName As String, ByVal password As String) As GpsGateway
         Return New GpsGateway With {.GpsAccount = New GpsAccount With {.GatewayId = gatewayId, .AccountId = accountId, .AccountUserName = userName, .AccountPassword = password, .FleetId = "77", .FleetPassword = "fleetpass"}}
     End Function
 
@@ -30,7 +30,7 @@ Public Class ITrakTests
 
     <Fact>
     Public Sub ReadsTheFleetWithSpeedInMph()
-        Dim gateway = GpsProviderTests.Gateway(4, "1001", "dispatch", "secret")
+        Dim gateway = NewGateway(4, "1001", "dispatch", "secret")
         Dim vehicles = gateway.GetVehicles()
         Assert.Equal({"501", "502"}, vehicles.Select(Function(v) v.VehicleId).ToArray())
         Assert.Equal(55, vehicles(0).Speed)
@@ -48,7 +48,7 @@ Public Class ITrakTests
 
     <Fact>
     Public Sub WrongPasswordFindsNoVehicle()
-        Assert.Empty(GpsProviderTests.Gateway(4, "1001", "dispatch", "wrong").GetVehicles())
+        Assert.Empty(NewGateway(4, "1001", "dispatch", "wrong").GetVehicles())
     End Sub
 
 End Class
@@ -56,7 +56,7 @@ End Class
 Public Class StreetEagleTests
     Inherits GpsProviderTests
 
-    Private ReadOnly gateway As GpsGateway = GpsProviderTests.Gateway(7, "SE-42", Nothing, Nothing)
+    Private ReadOnly gateway As GpsGateway = NewGateway(7, "SE-42", Nothing, Nothing)
 
     <Fact>
     Public Sub ReadsTheFleet()
@@ -103,7 +103,7 @@ End Class
 Public Class C3Tests
     Inherits GpsProviderTests
 
-    Private ReadOnly gateway As GpsGateway = GpsProviderTests.Gateway(1, Nothing, "c3user", "c3pass")
+    Private ReadOnly gateway As GpsGateway = NewGateway(1, Nothing, "c3user", "c3pass")
 
     <Fact>
     Public Sub LocatesTheDevices()
@@ -118,7 +118,7 @@ Public Class C3Tests
 
     <Fact>
     Public Sub FailingAsyncCallIsReportedThroughTheEvent()
-        Dim received = VehiclesAsync(GpsProviderTests.Gateway(1, Nothing, "c3user", "wrong"))
+        Dim received = VehiclesAsync(NewGateway(1, Nothing, "c3user", "wrong"))
         Assert.Null(received.Vehicles)
         Assert.Equal("Invalid user name or password", received.GpsError.Message)
     End Sub
@@ -128,7 +128,7 @@ End Class
 Public Class TeletracTests
     Inherits GpsProviderTests
 
-    Private ReadOnly gateway As GpsGateway = GpsProviderTests.Gateway(2, Nothing, "ttuser", "ttpass")
+    Private ReadOnly gateway As GpsGateway = NewGateway(2, Nothing, "ttuser", "ttpass")
 
     <Fact>
     Public Sub ReadsTheVehicles()
