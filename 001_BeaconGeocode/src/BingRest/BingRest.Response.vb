@@ -8,7 +8,6 @@ Namespace BingRest
      XmlTypeAttribute([Namespace]:="http://schemas.microsoft.com/search/local/ws/rest/v1"), _
      XmlRootAttribute([Namespace]:="http://schemas.microsoft.com/search/local/ws/rest/v1", IsNullable:=False)> _
     Public Class Response
-        Public Property StatusCode As Integer
         Public Property AuthenticationResultCode As AuthenticationResultCode
         Public Property ResourceSets As ResourceSet()
     End Class
