@@ -17,9 +17,11 @@ Public Class BingRestTests
         Assert.Equal("1600 Pennsylvania Ave NW", found.FoundLocation.Address.AddressLine)
         Assert.Equal("Washington", found.FoundLocation.Address.PrimaryCity)
         Assert.Equal("DC", found.FoundLocation.Address.Subdivision)
+        Assert.Equal("District of Columbia", found.FoundLocation.Address.County)
         Assert.Equal("1600 Pennsylvania Ave NW, Washington, DC 20500, United States", found.FoundLocation.Address.FormattedAddress)
         Assert.Equal(38.8977, found.FoundLocation.LatLong.Latitude)
         Assert.Equal(-77.0365, found.FoundLocation.LatLong.Longitude)
+        Assert.Equal("Washington", geocoder.GeocodeAddress("1600 Pennsylvania Ave NW #1, Washington").Results.Single().FoundLocation.Address.PrimaryCity)
 
         Dim several = geocoder.GeocodeAddress("Springfield")
         Assert.Equal(3, several.NumberFound)
@@ -51,6 +53,9 @@ Public Class BingRestTests
         Assert.StartsWith("Depart south", first(0).Instruction)
         Assert.Equal(47.6205, first(0).LatLong.Latitude)
         Assert.Equal(47.2366, first(1).LatLong.Latitude)
+
+        Dim toSuite = geocoder.GetRoute({"Space Needle Seattle", "2727 E D St #2, Tacoma"}, New RouteOptions With {.DistanceUnit = DistanceUnit.Kilometer})
+        Assert.Equal(inKm.Itinerary.Segments(0).Distance, toSuite.Itinerary.Distance, 2)
     End Sub
 
     <Fact>

@@ -37,11 +37,13 @@ Public Class BingSoapTests
         Assert.Equal(47.671, directions(0).LatLong.Latitude)
         Assert.Equal(inKm.Itinerary.Segments(1).Distance, directions(0).Distance)
         Assert.Contains("400 Broad St, Seattle", directions(1).Instruction)
+        Assert.Equal(inKm.Itinerary.Distance, StandIns.InGermanCulture(Function() geocoder.GetRoute(stops, New RouteOptions With {.DistanceUnit = DistanceUnit.Kilometer})).Itinerary.Distance, 3)
     End Sub
 
     <Fact>
-    Public Sub RouteThroughAnAmbiguousAddressIsNothing()
+    Public Sub RouteThroughAnAmbiguousOrUnplacedAddressIsNothing()
         Assert.Null(geocoder.GetRoute({"Springfield", "Space Needle Seattle"}, New RouteOptions()))
+        Assert.Null(geocoder.GetRoute({"100-110, 5th Ave New York", "Space Needle Seattle"}, New RouteOptions()))
     End Sub
 
 End Class

@@ -39,11 +39,13 @@ Public Class NavTeqTests
         Assert.Equal("<b>Depart</b> south toward <b>Tacoma Dome</b>", first.Directions(0).FormattedInstruction)
         Assert.Equal(DirectionAction.KeepStraight, first.Directions(0).Action)
         Assert.Equal(DirectionAction.RightRight, inKm.Itinerary.Segments(1).Directions(0).Action)
+        Assert.Equal(inKm.Itinerary.Distance, StandIns.InGermanCulture(Function() geocoder.GetRoute(stops, New RouteOptions With {.DistanceUnit = DistanceUnit.Kilometer})).Itinerary.Distance, 3)
     End Sub
 
     <Fact>
-    Public Sub RouteOfOneAddressIsNothing()
+    Public Sub RouteOfOneAddressOrToAPlaceNotFoundIsNothing()
         Assert.Null(geocoder.GetRoute({"Space Needle Seattle"}, New RouteOptions()))
+        Assert.Null(geocoder.GetRoute({"Space Needle Seattle", "Atlantis"}, New RouteOptions()))
     End Sub
 
 End Class

@@ -43,6 +43,20 @@ Public Class StandIns
         Next
     End Sub
 
+    ''' <summary>
+    ''' Runs a call on this thread as a server set to German would: a comma for decimals, a point
+    ''' between thousands.
+    ''' </summary>
+    Public Shared Function InGermanCulture(Of T)(ByVal [call] As Func(Of T)) As T
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Return [call]()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Function
+
     Private Class TestConfigurationMap
         Inherits ConfigurationFileMap
         Public Sub New()

@@ -11,7 +11,7 @@ Friend Class BingRestProvider
     Public Overrides Function GeocodeAddress(ByVal address As String) As FindResults
         Dim results = New FindResults()
         ' Placeholder {0} takes the escaped address and {1} the account's ServicePassword.
-        Dim url As String = String.Format(My.Settings.BingRestGeoCodeUrl, Uri.EscapeUriString(address), Me.GeocoderAccount.ServicePassword)
+        Dim url As String = String.Format(My.Settings.BingRestGeoCodeUrl, Uri.EscapeDataString(address), Me.GeocoderAccount.ServicePassword)
         Dim request As HttpWebRequest = WebRequest.Create(url)
 
         Dim xs As New XmlSerializer(GetType(BingRest.Response))
@@ -30,7 +30,7 @@ Friend Class BingRestProvider
             results.NumberFound += resourceSet.EstimatedTotal
             findResults.AddRange((From loc As BingRest.Location In resourceSet.Resources
                                   Where loc.GetType() Is GetType(BingRest.Location)
-                                  Select Confidence = loc.Confidence, Location = New Location With {.Address = New Address With {.AddressLine = loc.Address.AddressLine, .CountryRegion = loc.Address.CountryRegion, .County = loc.Address.CountryRegion, .FormattedAddress = loc.Name, .PostalCode = loc.Address.PostalCode, .PrimaryCity = loc.Address.Locality, .Subdivision = loc.Address.AdminDistrict}, .LatLong = New LatLong With {.Latitude = loc.Point.Latitude, .Longitude = loc.Point.Longitude}}
+                                  Select Confidence = loc.Confidence, Location = New Location With {.Address = New Address With {.AddressLine = loc.Address.AddressLine, .CountryRegion = loc.Address.CountryRegion, .County = loc.Address.AdminDistrict2, .FormattedAddress = loc.Name, .PostalCode = loc.Address.PostalCode, .PrimaryCity = loc.Address.Locality, .Subdivision = loc.Address.AdminDistrict}, .LatLong = New LatLong With {.Latitude = loc.Point.Latitude, .Longitude = loc.Point.Longitude}}
                                   Select New FindResult With {.FoundLocation = Location, .Score = getScore(Confidence)}).ToList())
 
         Next
@@ -90,9 +90,9 @@ Friend Class BingRestProvider
         Dim routingUrl As String = String.Empty
         ' Waypoints are numbered from 0 in input order, e.g. two stops give "wp.0=A&wp.1=B".
         For x As Integer = 0 To addresses.Length - 1
-            routingUrl += String.Format("wp.{0}={1}&", x, Uri.EscapeUriString(addresses(x)))
+            routingUrl += String.Format("wp.{0}={1}&", x, Uri.EscapeDataString(addresses(x)))
         Next
-        routingUrl.TrimEnd("&"c)
+        routingUrl = routingUrl.TrimEnd("&"c)
 
         Return String.Format(My.Settings.BingRestRoutingUrl, vehicle, routingUrl, optimize, distanceUnit, Me.GeocoderAccount.ServicePassword)
     End Function

@@ -14,7 +14,7 @@ Friend Class BingSoapProvider
     ''' <summary>
     ''' Anchored only at the start, so trailing text after the longitude still matches. Only digits,
     ''' dots and minus signs are captured, so an exponent or a plus sign makes the input go to the
-    ''' geocoder instead.
+    ''' geocoder instead, as does a capture that is not a number, such as a house-number range.
     ''' </summary>
     Const latLongRegex As String = "^\s*(?'lat'[\d.-]+)\s*,\s*(?'long'[\d.-]+)"
     Const latGroupName As String = "lat"
@@ -38,7 +38,9 @@ Friend Class BingSoapProvider
         ' Nothing just as for an address with no matches.
         Try
             response = geocoder.Geocode(broker)
+            geocoder.Close()
         Catch ex As Exception
+            geocoder.Abort()
             response = Nothing
         End Try
 
@@ -102,6 +104,8 @@ Friend Class BingSoapProvider
         Dim waypoint As BingSoapRouting.Waypoint
         Dim find As FindResults
         Dim m As Match
+        Dim lat As Double
+        Dim lon As Double
 
         req = New RouteRequest()
         req.Credentials = New BingSoapRouting.Credentials()
@@ -137,10 +141,12 @@ Friend Class BingSoapProvider
                 waypoint = New BingSoapRouting.Waypoint()
                 m = Regex.Match(address, latLongRegex)
                 If ((Not (m) Is Nothing) _
-                            AndAlso m.Success) Then
+                            AndAlso m.Success _
+                            AndAlso Double.TryParse(m.Groups(latGroupName).Value, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, lat) _
+                            AndAlso Double.TryParse(m.Groups(longGroupName).Value, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, lon)) Then
                     waypoint.Location = New BingSoapRouting.Location() With _
-                            {.Latitude = CType(m.Groups(latGroupName).Value, Double), 
-                              .Longitude = CType(m.Groups(longGroupName).Value, Double)}
+                            {.Latitude = lat, 
+                              .Longitude = lon}
                 Else
                     ' An ambiguous address (more than one result) or a weak match is not used.
                     find = GeocodeAddress(address)
@@ -165,7 +171,9 @@ Friend Class BingSoapProvider
         response = Nothing
         Try
             response = client.CalculateRoute(req)
+            client.Close()
         Catch ex As Exception
+            client.Abort()
             response = Nothing
         End Try
 

@@ -270,9 +270,9 @@ Friend Class MapPointProvider
 
     ''' <summary>
     ''' Exactly one comma is required. "47.6, -122.3" gives 47.6 and -122.3, because TryParse
-    ''' accepts surrounding spaces and uses the current culture. Text with more commas, such as "12
-    ''' Main St, Springfield, IL", is not split into coordinates and is geocoded. No range check is
-    ''' made on the values.
+    ''' accepts surrounding spaces and reads the point as the decimal sign in any culture. Text with
+    ''' more commas, such as "12 Main St, Springfield, IL", is not split into coordinates and is
+    ''' geocoded. No range check is made on the values.
     ''' </summary>
     Private Function GetMapPointLatLongFromString(ByVal latLongString As String) As MapPointv4.LatLong
         Dim latLong As MapPointv4.LatLong = Nothing
@@ -285,7 +285,7 @@ Friend Class MapPointProvider
         If (latLongParts.Length = 2) Then
             latStr = latLongParts(0)
             longStr = latLongParts(1)
-            If (Double.TryParse(latStr, latValue) AndAlso Double.TryParse(longStr, longValue)) Then
+            If (Double.TryParse(latStr, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, latValue) AndAlso Double.TryParse(longStr, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, longValue)) Then
                 latLong = New MapPointv4.LatLong()
                 latLong.Latitude = latValue
                 latLong.Longitude = longValue

@@ -78,6 +78,8 @@ Partial Friend Class NavTeqProvider
 
         For Each address In addresses
             coord = getCoordinateFromAddressString(address)
+            ' An address that is neither coordinates nor found gives no route.
+            If coord Is Nothing Then Return route
 
             ' The first address is the start, the last is the destination, and every one between
             ' is a via point, in the given order. With a single address the first branch wins, so
@@ -242,7 +244,7 @@ Partial Friend Class NavTeqProvider
         Dim lon As Double
 
         If coordinateStrings.Length = 2 Then
-            If Double.TryParse(coordinateStrings(0), lat) AndAlso Double.TryParse(coordinateStrings(1), lon) Then
+            If Double.TryParse(coordinateStrings(0), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, lat) AndAlso Double.TryParse(coordinateStrings(1), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, lon) Then
                 navTeqCoordinate = New NavTeqRouting.Coordinate
                 ' The routing service takes coordinates in degrees times 60, so 47.5 is sent as
                 ' 2850. getLatLongFromNavTeqCoordinate divides by 60 on the way back.

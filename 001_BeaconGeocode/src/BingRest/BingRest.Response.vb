@@ -51,6 +51,7 @@ Namespace BingRest
     Public Class Address
         Public Property AddressLine As String
         Public Property AdminDistrict As String
+        Public Property AdminDistrict2 As String
         Public Property CountryRegion As String
         Public Property Locality As String
         Public Property PostalCode As String
