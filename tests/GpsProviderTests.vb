@@ -41,6 +41,7 @@ Public Class ITrakTests
         Dim one = gateway.GetVehicle("502")
         Assert.Equal(47.2366, one.Latitude)
         Assert.Equal(-122.427, one.Longitude)
+        Assert.Equal(47.2366, StandIns.InGermanCulture(Function() gateway.GetVehicle("502")).Latitude)
         Assert.Equal("Invalid VehicleId or AccountId", Assert.Throws(Of Exception)(Function() gateway.GetVehicle("999")).Message)
 
         Assert.Equal({"501", "502"}, VehiclesAsync(gateway).Vehicles.Select(Function(v) v.VehicleId).ToArray())
@@ -49,6 +50,20 @@ Public Class ITrakTests
     <Fact>
     Public Sub WrongPasswordFindsNoVehicle()
         Assert.Empty(NewGateway(4, "1001", "dispatch", "wrong").GetVehicles())
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableServiceIsReportedThroughTheEvent()
+        Dim settings = CType(GetType(GpsGateway).Assembly.GetType("BeaconGps.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        Dim url = settings("ITrakUrl")
+        settings("ITrakUrl") = "http://127.0.0.1:1/itrak"
+        Try
+            Dim received = VehiclesAsync(NewGateway(4, "1001", "dispatch", "secret"))
+            Assert.Null(received.Vehicles)
+            Assert.NotEmpty(received.GpsError.Message)
+        Finally
+            settings("ITrakUrl") = url
+        End Try
     End Sub
 
 End Class

@@ -86,7 +86,8 @@ Public Class C3Gateway : Inherits BaseGateway
             eventArgs.GpsError = New GpsError
             With eventArgs.GpsError
                 .Message = If(ex.InnerException, ex).Message
-                .Source = ex.StackTrace
+                .Source = ex.Source
+                .StackTrace = ex.StackTrace
             End With
         End Try
         RaiseGetVehiclesCompleted(eventArgs)

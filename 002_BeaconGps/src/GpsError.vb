@@ -33,4 +33,14 @@ Public Class GpsError
     End Property
     Private _source As String
 
+    Public Property StackTrace As String
+        Get
+            Return _stackTrace
+        End Get
+        Set(value As String)
+            _stackTrace = value
+        End Set
+    End Property
+    Private _stackTrace As String
+
 End Class

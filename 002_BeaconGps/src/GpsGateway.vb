@@ -149,7 +149,7 @@ Public Class GpsGateway
             With e.GpsError
                 .Message = ex.Message
                 .Source = ex.Source
-                .Source = ex.StackTrace
+                .StackTrace = ex.StackTrace
             End With
             RaiseEvent GetMessagesCompleted(Me, e)
         End Try
@@ -176,7 +176,7 @@ Public Class GpsGateway
             With e.GpsError
                 .Message = ex.Message
                 .Source = ex.Source
-                .Source = ex.StackTrace
+                .StackTrace = ex.StackTrace
             End With
             RaiseEvent GetVehiclesCompleted(Me, e)
         End Try
@@ -195,6 +195,9 @@ Public Class GpsGateway
         RaiseEvent GetVehiclesCompleted(sender, e)
     End Sub
     Private Sub pITrakGateway_GetVehiclesCompleted(ByVal sender As Object, ByVal e As GetVehiclesEventArgs) Handles pITrakGateway.GetVehiclesCompleted
+        RaiseEvent GetVehiclesCompleted(sender, e)
+    End Sub
+    Private Sub pContigoGateway_GetVehiclesCompleted(ByVal sender As Object, ByVal e As GetVehiclesEventArgs) Handles pContigoGateway.GetVehiclesCompleted
         RaiseEvent GetVehiclesCompleted(sender, e)
     End Sub
     Private Sub pTomTomWorkGateway_GetVehiclesCompleted(ByVal sender As Object, ByVal e As GetVehiclesEventArgs) Handles pTomTomWorkGateway.GetVehiclesCompleted

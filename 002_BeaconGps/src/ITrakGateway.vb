@@ -126,8 +126,8 @@ Public Class ITrakGateway : Inherits BaseGateway
     End Sub
 
     ''' <summary>
-    ''' The completed event is raised only after the response has been read and parsed without an
-    ''' exception.
+    ''' The completed event is raised once the response has been read and parsed, or with GpsError
+    ''' set when the request failed, timed out or could not be read.
     ''' </summary>
     Private Sub GetResponseComplete(ByVal result As IAsyncResult)
 
@@ -141,6 +141,13 @@ Public Class ITrakGateway : Inherits BaseGateway
         Try
             itrakResponse = CType(request.EndGetResponse(result), HttpWebResponse)
             eventArgs.Vehicles = GetVehiclesFromResponse(itrakResponse).ToArray
+        Catch ex As Exception
+            eventArgs.GpsError = New GpsError
+            With eventArgs.GpsError
+                .Message = ex.Message
+                .Source = ex.Source
+                .StackTrace = ex.StackTrace
+            End With
         Finally
             If itrakResponse IsNot Nothing Then
                 itrakResponse.Close()
@@ -178,8 +185,8 @@ Public Class ITrakGateway : Inherits BaseGateway
                 Dim vehicle As New GpsVehicle
                 With vehicle
                     .VehicleId = match.Groups("vehicleId").Value
-                    .Latitude = CDbl(match.Groups("lat").Value)
-                    .Longitude = CDbl(match.Groups("lon").Value)
+                    .Latitude = Double.Parse(match.Groups("lat").Value, System.Globalization.CultureInfo.InvariantCulture)
+                    .Longitude = Double.Parse(match.Groups("lon").Value, System.Globalization.CultureInfo.InvariantCulture)
                     Dim speed As Integer
                     ' Integer.TryParse rejects a fractional speed such as "45.5". In that case
                     ' speed and direction both stay unset.

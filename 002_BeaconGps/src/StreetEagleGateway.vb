@@ -132,7 +132,7 @@ Public Class StreetEagleGateway : Inherits BaseGateway
             With eventArgs.GpsError
                 .Message = e.Error.Message
                 .Source = e.Error.Source
-                .Source = e.Error.StackTrace
+                .StackTrace = e.Error.StackTrace
             End With
         End If
         RaiseGetVehiclesCompleted(eventArgs)
@@ -167,7 +167,7 @@ Public Class StreetEagleGateway : Inherits BaseGateway
             With eventArgs.GpsError
                 .Message = e.Error.Message
                 .Source = e.Error.Source
-                .Source = e.Error.StackTrace
+                .StackTrace = e.Error.StackTrace
             End With
         End If
         RaiseGetMessagesCompleted(eventArgs)

@@ -87,7 +87,8 @@ Public Class TeletracGateway : Inherits BaseGateway
             eventArgs.GpsError = New GpsError
             With eventArgs.GpsError
                 .Message = e.Error.Message
-                .Source = e.Error.StackTrace
+                .Source = e.Error.Source
+                .StackTrace = e.Error.StackTrace
             End With
         End If
         RaiseGetVehiclesCompleted(eventArgs)
