@@ -47,7 +47,7 @@ Friend Class BingSoapProvider
         find = Nothing
         If ((Not (response) Is Nothing) _
                     AndAlso (response.Results.Count > 0)) Then
-            find = GetFindReultsFromGeocodeResponse(response)
+            find = GetFindResultsFromGeocodeResponse(response)
         End If
         Return find
     End Function
@@ -55,7 +55,7 @@ Friend Class BingSoapProvider
     ''' <summary>
     ''' Expects every result to carry at least one entry in Locations; only the first one is used.
     ''' </summary>
-    Private Function GetFindReultsFromGeocodeResponse(ByVal geocodeResp As GeocodeResponse) As FindResults
+    Private Function GetFindResultsFromGeocodeResponse(ByVal geocodeResp As GeocodeResponse) As FindResults
         Dim find As FindResults
         Dim list As System.Collections.Generic.List(Of FindResult)
 

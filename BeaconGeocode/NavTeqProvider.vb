@@ -22,7 +22,7 @@ Partial Friend Class NavTeqProvider
     End Property
 
     Private _routingService As BeaconGeocode.NavTeqRouting.Map24Routing
-    Private ReadOnly Property RountingService() As NavTeqRouting.Map24Routing
+    Private ReadOnly Property RoutingService() As NavTeqRouting.Map24Routing
         Get
             If (_routingService Is Nothing) Then
                 _routingService = New NavTeqRouting.Map24Routing
@@ -105,7 +105,7 @@ Partial Friend Class NavTeqProvider
         ' routing call.
         If startCoordSet AndAlso destCoordSet Then
             request.ViaPoints = vias.ToArray
-            route = getRouteFromNavTeqRoute(RountingService.calculateRoute(header, request), routeOptions.DistanceUnit)
+            route = getRouteFromNavTeqRoute(RoutingService.calculateRoute(header, request), routeOptions.DistanceUnit)
         End If
 
         Return route
@@ -324,7 +324,7 @@ Partial Friend Class NavTeqProvider
             ' The action comes from the segment's hint, so every direction in one segment gets the
             ' same action.
             direction.Action = getDirectionAction(navTeqSegment.Direction.Hint)
-            direction.DirectionType = Beacongeocode.DirectionType.Driving
+            direction.DirectionType = BeaconGeocode.DirectionType.Driving
             instruction = navTeqDirection.Text
             ' The plain text drops every bracketed tag, so "Turn [b]left[/b]" becomes "Turn left".
             ' The lazy match keeps two separate tags from being swallowed as one.
