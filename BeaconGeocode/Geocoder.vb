@@ -44,16 +44,16 @@ Public Class Geocoder
         Dim returnGeocoder As BaseGeocoder = Nothing
 
         Select Case Me.GeocoderAccount.ServiceId
-            Case "MapPoint"
+            Case MapPointProvider.MapPointServiceId
                 ' MapPoint accounts are served by the Bing REST provider, and their
                 ' ServicePassword is replaced by the configured Bing key.
                 Me.GeocoderAccount.ServicePassword = My.Settings.BingMapKey
                 returnGeocoder = New BingRestProvider()
-            Case "NavTeq"
+            Case NavTeqProvider.NavTeqServiceId
                 returnGeocoder = New NavTeqProvider()
-            Case "BingRest"
+            Case BingRestProvider.BingRestServiceId
                 returnGeocoder = New BingRestProvider()
-            Case "BingSoap"
+            Case BingSoapProvider.BingSoapServiceId
                 returnGeocoder = New BingSoapProvider()
         End Select
 

@@ -64,25 +64,25 @@ Public Class GpsGateway
         If Me.GpsAccount Is Nothing Then Throw New Exception("GpsAccount is required")
         Dim bg As BaseGateway = Nothing
         Select Case Me.GpsAccount.GatewayId
-            Case 1
+            Case C3Gateway.C3GatewayId
                 If pC3Gateway Is Nothing Then pC3Gateway = New C3Gateway
                 bg = pC3Gateway
-            Case 2
+            Case TeletracGateway.TeletracGatewayId
                 If pTeletracGateway Is Nothing Then pTeletracGateway = New TeletracGateway
                 bg = pTeletracGateway
-            Case 3
+            Case VehiclePathGateway.VehiclePathGatewayId
                 If pVehiclePathGateway Is Nothing Then pVehiclePathGateway = New VehiclePathGateway
                 bg = pVehiclePathGateway
-            Case 4
+            Case ITrakGateway.ITrakGatewayId
                 If pITrakGateway Is Nothing Then pITrakGateway = New ITrakGateway
                 bg = pITrakGateway
-            Case 5
+            Case TomTomWorkGateway.TomTomWorkGatewayId
                 If pTomTomWorkGateway Is Nothing Then pTomTomWorkGateway = New TomTomWorkGateway
                 bg = pTomTomWorkGateway
-            Case 6
+            Case ContigoGateway.ContigoGatewayId
                 If pContigoGateway Is Nothing Then pContigoGateway = New ContigoGateway
                 bg = pContigoGateway
-            Case 7
+            Case StreetEagleGateway.StreetEagleId
                 If pStreetEagleGateway Is Nothing Then pStreetEagleGateway = New StreetEagleGateway
                 bg = pStreetEagleGateway
         End Select
