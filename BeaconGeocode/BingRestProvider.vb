@@ -114,7 +114,7 @@ Friend Class BingRestProvider
     End Function
 
     ''' <summary>
-    ''' Unrecognized maneuver types return the default value of DirectionAction.
+    ''' Unrecognized maneuver types return Other.
     ''' </summary>
     Private Function getAction(ByVal maneuverType As String) As DirectionAction
         Select Case maneuverType
@@ -137,8 +137,7 @@ Friend Class BingRestProvider
             Case "ArriveFinish"
                 Return DirectionAction.Arrive
             Case Else
-                Dim action As DirectionAction
-                Return action
+                Return DirectionAction.Other
         End Select
     End Function
 End Class

@@ -276,7 +276,7 @@ Friend Class MapPointProvider
     ''' </summary>
     Private Function GetMapPointLatLongFromString(ByVal latLongString As String) As MapPointv4.LatLong
         Dim latLong As MapPointv4.LatLong = Nothing
-        Dim latLongParts As String() = latLongString.Split(CChar(","))
+        Dim latLongParts As String() = latLongString.Split(","c)
         Dim latStr As String
         Dim latValue As Double
         Dim longStr As String

@@ -170,13 +170,13 @@ Partial Friend Class NavTeqProvider
                 End If
 
                 findResult = New FindResult
-                findResult.Score = Convert.ToDouble(alternative.Similarity)
+                findResult.Score = alternative.Similarity
                 findResult.FoundLocation = getLocationFromNavTeqLocation(alternative)
                 lstFindResults.Add(findResult)
 
             Next
 
-            findResults.TopScore = Convert.ToDouble(topScore)
+            findResults.TopScore = topScore
             findResults.Results = lstFindResults.ToArray
 
         End If
